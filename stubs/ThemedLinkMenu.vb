@@ -261,8 +261,9 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
             For Each item As ThemedLinkMenuItem In shown
                 Dim state As LinkMenuItemState = item.State
                 If item.Level > 0 Then
-                    Using brush As New LinearGradientBrush(New Rectangle(0, item.Bounds.Top - 1, Width, 20), colors.Back, SubItemBackgroundGradientEnd, LinearGradientMode.Horizontal)
-                        e.Graphics.FillRectangle(brush, 0, item.Bounds.Top - 1, Width, 20)
+                    Dim row As New Rectangle(0, item.Bounds.Top - 1, Width, 20)
+                    Using brush As New LinearGradientBrush(row, colors.Back, SubItemBackgroundGradientEnd, LinearGradientMode.Horizontal)
+                        e.Graphics.FillRectangle(brush, row)
                     End Using
                 End If
                 Dim ownerDraw As New ThemedLinkMenuOwnerDrawEventArgs(item, e.Graphics)
