@@ -20,14 +20,14 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim ThemedLinkMenuEntry1 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry2 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry3 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry4 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry5 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry6 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry7 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
-        Dim ThemedLinkMenuEntry8 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem1 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem2 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem3 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem4 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem5 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem6 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem7 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
+        Dim ThemedLinkMenuItem8 As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.MyThemedLinkMenu = New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenu
         Me.PanelManager1 = New MicroFour.StrataFrame.UI.Windows.Forms.PanelManager
@@ -91,25 +91,25 @@ Partial Class Form1
         '
         Me.MyThemedLinkMenu.Dock = System.Windows.Forms.DockStyle.Left
         Me.MyThemedLinkMenu.ItemBackNormalBackground = True
-        ThemedLinkMenuEntry1.Key = "FirstPageLink"
-        ThemedLinkMenuEntry1.PanelManagerPageName = "CustomersPage"
-        ThemedLinkMenuEntry1.Title = "Customers"
-        ThemedLinkMenuEntry2.Key = "LinkMenuStylesLink"
-        ThemedLinkMenuEntry2.PanelManagerPageName = "LinkMenuStyles"
-        ThemedLinkMenuEntry3.GroupKey = "Sub1"
-        ThemedLinkMenuEntry3.Key = "SecondPage.Sub1Link"
-        ThemedLinkMenuEntry4.Title = "test"
-        ThemedLinkMenuEntry3.SubLinks.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuEntry4})
-        ThemedLinkMenuEntry3.Title = "Sub1"
-        ThemedLinkMenuEntry5.GroupKey = "Sub2"
-        ThemedLinkMenuEntry5.Key = "SecondPage.Sub2Link"
-        ThemedLinkMenuEntry5.Title = "Sub2"
-        ThemedLinkMenuEntry2.SubLinks.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuEntry3, ThemedLinkMenuEntry5})
-        ThemedLinkMenuEntry2.Title = "Link Menu Styles"
-        ThemedLinkMenuEntry6.Key = "AdvancedUsageLink"
-        ThemedLinkMenuEntry6.PanelManagerPageName = "AdvancedUsage"
-        ThemedLinkMenuEntry6.Title = "Advanced Usage"
-        Me.MyThemedLinkMenu.ItemCollection.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuEntry1, ThemedLinkMenuEntry2, ThemedLinkMenuEntry6})
+        ThemedLinkMenuItem1.Key = "FirstPageLink"
+        ThemedLinkMenuItem1.PanelManagerPageName = "CustomersPage"
+        ThemedLinkMenuItem1.Title = "Customers"
+        ThemedLinkMenuItem2.Key = "LinkMenuStylesLink"
+        ThemedLinkMenuItem2.PanelManagerPageName = "LinkMenuStyles"
+        ThemedLinkMenuItem3.GroupKey = "Sub1"
+        ThemedLinkMenuItem3.Key = "SecondPage.Sub1Link"
+        ThemedLinkMenuItem4.Title = "test"
+        ThemedLinkMenuItem3.SubLinks.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuItem4})
+        ThemedLinkMenuItem3.Title = "Sub1"
+        ThemedLinkMenuItem5.GroupKey = "Sub2"
+        ThemedLinkMenuItem5.Key = "SecondPage.Sub2Link"
+        ThemedLinkMenuItem5.Title = "Sub2"
+        ThemedLinkMenuItem2.SubLinks.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuItem3, ThemedLinkMenuItem5})
+        ThemedLinkMenuItem2.Title = "Link Menu Styles"
+        ThemedLinkMenuItem6.Key = "AdvancedUsageLink"
+        ThemedLinkMenuItem6.PanelManagerPageName = "AdvancedUsage"
+        ThemedLinkMenuItem6.Title = "Advanced Usage"
+        Me.MyThemedLinkMenu.ItemCollection.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuItem1, ThemedLinkMenuItem2, ThemedLinkMenuItem6})
         Me.MyThemedLinkMenu.ItemRenderStyle = MicroFour.StrataFrame.UI.Windows.Forms.LinkMenuItemRenderStyle.Office2007Button
         Me.MyThemedLinkMenu.LinkedPanelManager = Me.PanelManager1
         Me.MyThemedLinkMenu.Location = New System.Drawing.Point(0, 60)
@@ -175,11 +175,11 @@ Partial Class Form1
         'ChildThemedLinkMenu
         '
         Me.ChildThemedLinkMenu.Dock = System.Windows.Forms.DockStyle.Left
-        ThemedLinkMenuEntry7.RightGlyph = MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuGlyph.OpenCaratRight
-        ThemedLinkMenuEntry7.Title = "Context Menu"
-        ThemedLinkMenuEntry8.Key = "CustomBackground"
-        ThemedLinkMenuEntry8.Title = "Custom Background"
-        Me.ChildThemedLinkMenu.ItemCollection.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuEntry7, ThemedLinkMenuEntry8})
+        ThemedLinkMenuItem7.RightGlyph = MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuGlyph.OpenCaratRight
+        ThemedLinkMenuItem7.Title = "Context Menu"
+        ThemedLinkMenuItem8.Key = "CustomBackground"
+        ThemedLinkMenuItem8.Title = "Custom Background"
+        Me.ChildThemedLinkMenu.ItemCollection.AddRange(New MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuItem() {ThemedLinkMenuItem7, ThemedLinkMenuItem8})
         Me.ChildThemedLinkMenu.LinkedPanelManager = Nothing
         Me.ChildThemedLinkMenu.Location = New System.Drawing.Point(0, 0)
         Me.ChildThemedLinkMenu.Name = "ChildThemedLinkMenu"

@@ -57,7 +57,7 @@ Public Class Form1
         'The ActiveItemChanged event is raised whenever a new link is clicked and becomes
         'the active item in the ThemedLinkMenu.  We will use this event to consolidate code
         'that is common to all links.  It is not necessary to handle the ActiveItemChanged
-        'event to work with ThemedLinkMenu or its collection of ThemedLinkMenuEntry objects.
+        'event to work with ThemedLinkMenu or its collection of ThemedLinkMenuItem objects.
         'It is shown here for demonstration purposes, only.
 
         'In this application, whenever an item is changed due to being clicked (or programattically
@@ -68,7 +68,7 @@ Public Class Form1
 
     Private Sub ChildThemedLinkMenu_OwnerDrawItemBackground(ByVal sender As Object, ByVal e As MicroFour.StrataFrame.UI.Windows.Forms.ThemedLinkMenuOwnerDrawEventArgs) Handles ChildThemedLinkMenu.OwnerDrawItemBackground
 
-        'The Key property of a ThemedLinkMenuEntry may be set programattically.  In the
+        'The Key property of a ThemedLinkMenuItem may be set programattically.  In the
         'designer, its value may only be set once, when the item is first created.  At runtime,
         'however, the Key property may be modified by the application developer.
         If e.Item.Key = "CustomBackground" And e.Item.State = LinkMenuItemState.Hot Then
@@ -132,7 +132,7 @@ Public Class Form1
     Private Sub rbRenderStyle_StandardLinks_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbRenderStyle_StandardLinks.CheckedChanged
 
         'The ItemRenderStyle property of the ThemedLinkMenu determines the default rendering
-        'style for its collection of ThemedLinkMenuEntry objects.
+        'style for its collection of ThemedLinkMenuItem objects.
         MyThemedLinkMenu.ItemRenderStyle = LinkMenuItemRenderStyle.StandardLinks
 
     End Sub
@@ -140,7 +140,7 @@ Public Class Form1
     Private Sub rbRenderStyle_Office2007_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbRenderStyle_Office2007.CheckedChanged
 
         'The ItemRenderStyle property of the ThemedLinkMenu determines the default rendering
-        'style for its collection of ThemedLinkMenuEntry objects.
+        'style for its collection of ThemedLinkMenuItem objects.
         MyThemedLinkMenu.ItemRenderStyle = LinkMenuItemRenderStyle.Office2007Button
 
     End Sub
