@@ -83,9 +83,9 @@ Public Class Form1
         'Handle the ItemClicked event to show a ContextMenuStrip when an item is clicked
         'that has a glyph to identify it as a node.
         If e.Item.RightGlyph <> ThemedLinkMenuGlyph.None Then
-            ' The x offset of 150 equals the width of ChildThemedLinkMenu, so the strip opens at
-            ' its right edge, level with the top of the clicked item.
-            ThemedContextMenuStrip1.Show(ChildThemedLinkMenu, 150, e.Item.Bounds.Top)
+            ' The strip opens at the right edge of ChildThemedLinkMenu, level with the top of the
+            ' clicked item.
+            ThemedContextMenuStrip1.Show(ChildThemedLinkMenu, ChildThemedLinkMenu.Width, e.Item.Bounds.Top)
         End If
 
     End Sub

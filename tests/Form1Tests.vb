@@ -249,7 +249,7 @@ Public Class Form1Tests
             Assert.False(form.ThemedContextMenuStrip1.Visible)
             Mouse(form.ChildThemedLinkMenu, contextItem)
             Assert.True(form.ThemedContextMenuStrip1.Visible)
-            Assert.Equal(form.ChildThemedLinkMenu.PointToScreen(New Point(150, contextItem.Bounds.Top)), form.ThemedContextMenuStrip1.Location)
+            Assert.Equal(form.ChildThemedLinkMenu.PointToScreen(New Point(form.ChildThemedLinkMenu.Width, contextItem.Bounds.Top)), form.ThemedContextMenuStrip1.Location)
             form.ThemedContextMenuStrip1.Close()
         End Using
     End Sub
